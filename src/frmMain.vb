@@ -258,7 +258,7 @@ Public Class frmMain
            If reply = MsgBoxResult.Ok Then
                bytes(0) = Asc("S")
                bytes(1) = Month(Today)
-               bytes(2) = Day(Today)
+               bytes(2) = DateAndTime.Day(Today)
                ' The year goes as an offset from 2000 so it fits in one byte, for example 2024
                ' becomes 24.
                bytes(3) = Year(Today) - 2000
