@@ -1,0 +1,65 @@
+Public Class SerialTests
+	Private Shared Function Query(ByVal b As Bench) As String
+		b.Form.mnuComm.MenuItems(0).PerformClick()
+		b.Form.mnuQuery.PerformClick()
+		Return b.Status
+	End Function
+
+	<Fact> Public Sub StartListsTheCounterPortAlone()
+		Using b As New Bench(True)
+			Assert.Equal({"COM3"}, b.Form.mnuComm.MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
+			Assert.Equal("Port 3 is a Com Port.", b.Status)
+		End Using
+	End Sub
+
+	<Fact> Public Sub QueryNeedsAPort()
+		Using b As New Bench(True)
+			Dim message As String = Nothing
+			Bench.OnModal(Sub(f)
+				message = Bench.MessageBoxText(f)
+				Bench.Click(f, "OK")
+			End Sub)
+			b.Form.mnuQuery.PerformClick()
+			Assert.Equal("You must select a COM port first", message)
+			Assert.False(b.Form.mnuUpload.Enabled)
+		End Using
+	End Sub
+
+	<Fact> Public Sub QueryIdentifiesCounterAndEnablesItsJobs()
+		Using b As New Bench(True)
+			Assert.Equal("Digital Geiger Counter with 003 datapoints identified on COM3", Query(b))
+			Assert.True(b.Form.mnuUpload.Enabled AndAlso b.Form.mnuErase.Enabled AndAlso b.Form.mnuSetdate.Enabled)
+		End Using
+	End Sub
+
+	<Fact> Public Sub UploadListsEachReading()
+		Using b As New Bench(True)
+			Query(b)
+			b.Form.mnuUpload.PerformClick()
+			Assert.Equal(Bench.Readings, b.Form.ListBox1.Items.Cast(Of String))
+			Assert.Equal("3", b.Form.txtTotal.Text)
+			Assert.Equal("Upload complete.", b.Status)
+		End Using
+	End Sub
+
+	<Fact> Public Sub EraseEmptiesTheCounter()
+		Using b As New Bench(True)
+			Query(b)
+			Bench.OnModal(Sub(f) Bench.Click(f, "Yes"))
+			b.Form.mnuErase.PerformClick()
+			Assert.Equal("Digital Geiger Counter erase successful.", b.Status)
+			Assert.Equal("Digital Geiger Counter with 000 datapoints identified on COM3", Query(b))
+		End Using
+	End Sub
+
+	<Fact> Public Sub SetDateSetsTheCounterClockToToday()
+		Using b As New Bench(True)
+			Query(b)
+			Bench.OnModal(Sub(f) Bench.Click(f, "OK"))
+			b.Form.mnuSetdate.PerformClick()
+			Assert.Equal("Digital Geiger Counter set time/date successful.", b.Status)
+			Threading.Thread.Sleep(200)
+			Assert.Contains("clock set to " & Format(Today, "MM/dd/yy"), b.CounterOutput)
+		End Using
+	End Sub
+End Class
