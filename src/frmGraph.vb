@@ -33,7 +33,7 @@ Public Class frmGraph
         MAXXD = "02/12/01 13:00:33"
         MAXY = 0
         MINY = 660000
-        MINXD = "02/12/26 13:00:33"
+        MINXD = Date.MaxValue
         Dim i As Integer
         For i = 0 To PLOTPOINTS - 1
             If MAXXD < m_X(i) Then

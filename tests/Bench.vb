@@ -9,6 +9,7 @@ Public Class Bench
 	Public ReadOnly Form As frmMain
 	Private ReadOnly m_Output As New Text.StringBuilder
 	Private m_Counter As Process
+	Private Shared s_Timers As New List(Of Timer)
 
 	Public Sub New(Optional ByVal withCounter As Boolean = False)
 		' Mono's file dialog falls back to the desktop folder when the folder that it used last
@@ -53,6 +54,9 @@ Public Class Bench
 	End Property
 
 	Public Sub Dispose() Implements IDisposable.Dispose
+		' Answers that no form took end with the test.
+		s_Timers.ForEach(Sub(t) t.Dispose())
+		s_Timers.Clear()
 		If Not Form.IsDisposed Then Form.Close()
 		If m_Counter IsNot Nothing Then m_Counter.Kill() : m_Counter.WaitForExit()
 		Directory.SetCurrentDirectory(Path.GetTempPath())
@@ -63,6 +67,7 @@ Public Class Bench
 	Public Shared Sub OnModal(ByVal ParamArray answers() As Action(Of Form))
 		Dim done As New List(Of Form)
 		Dim t As New Timer With {.Interval = 100}
+		s_Timers.Add(t)
 		AddHandler t.Tick, Sub()
 			Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not done.Contains(x))
 			If f Is Nothing Then Return
