@@ -69,9 +69,14 @@ Public Class Rs232
 		If c_write(m_Fd, data, New IntPtr(data.Length)).ToInt64() <> data.Length Then Throw New IOException("Write failed")
 	End Sub
 
-	' Each character goes as one byte, so Chr(i) arrives as i for every i up to 255.
+	' Each character goes as one byte, its Asc code, so Chr(i) arrives as i for every i up to
+	' 255 (under Mono, Chr(128) to Chr(159) are the Windows-1252 characters, not Latin-1).
 	Public Sub Write(ByVal data As String)
-		Write(System.Text.Encoding.GetEncoding(28591).GetBytes(data))
+		Dim bytes(data.Length - 1) As Byte
+		For i As Integer = 0 To data.Length - 1
+			bytes(i) = CByte(Asc(data(i)))
+		Next
+		Write(bytes)
 	End Sub
 
 	' Waits for exactly count bytes, which InputStream then holds; throws when they don't come.

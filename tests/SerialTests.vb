@@ -52,6 +52,17 @@ Public Class SerialTests
 		End Using
 	End Sub
 
+	<Fact> Public Sub UploadReportsReadingsThatDoNotComeAsNotReceived()
+		Using b As New Bench(True)
+			Query(b)
+			Bench.OnModal(Sub(f) Bench.Click(f, "Yes"))
+			b.Form.mnuErase.PerformClick()
+			b.Form.mnuUpload.PerformClick()
+			Assert.Equal({"Upload complete.", "Datapoint #3 not received!", "Datapoint #2 not received!", "Datapoint #1 not received!", "Uploading 3 datapoints..."}, b.Form.txtStatus.Lines.Take(5))
+			Assert.Equal(0, b.Form.ListBox1.Items.Count)
+		End Using
+	End Sub
+
 	<Fact> Public Sub SetDateSetsTheCounterClockToToday()
 		Using b As New Bench(True)
 			Query(b)
