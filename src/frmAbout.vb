@@ -17,7 +17,7 @@ Public Class frmAbout
 		Dim ver As New AssemblyInfo
 		Me.Text = "About " & ver.Title
 		lblTitle.Text = ver.Title
-		lblVersion.Text = "Version " & Application.ProductVersion
+		lblVersion.Text = "Version " & GetType(frmAbout).Assembly.GetName().Version.ToString()
 	End Sub
 
 	Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
