@@ -84,10 +84,9 @@ Public Class Bench
 		t.Start()
 	End Sub
 
-	' The text of a message box; Nothing for another form.
+	' The text of a message box (Mono's MessageBoxForm).
 	Public Shared Function MessageBoxText(ByVal f As Form) As String
-		Dim field As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-		Return If(field Is Nothing, Nothing, field.GetValue(f))
+		Return f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
 	End Function
 
 	Public Shared Sub Click(ByVal f As Form, ByVal button As String)

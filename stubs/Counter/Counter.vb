@@ -19,7 +19,7 @@ Module Counter
 
 	Private m_Master As Integer
 	Private m_Readings As New List(Of Integer())
-	Private m_Clock As Date = Now
+	Private m_Clock As Date
 
 	Function Main(ByVal args As String()) As Integer
 		If args.Length <> 2 Then
