@@ -89,6 +89,14 @@ Public Class Bench
 		Return f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
 	End Function
 
+	' Reads a message box's text, then answers it OK.
+	Public Shared Function Acknowledge(ByVal read As Action(Of String)) As Action(Of Form)
+		Return Sub(f)
+			read(MessageBoxText(f))
+			Click(f, "OK")
+		End Sub
+	End Function
+
 	Public Shared Sub Click(ByVal f As Form, ByVal button As String)
 		f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
 	End Sub

@@ -22,10 +22,7 @@ Public Class ChartTests
 		Using b As New Bench
 			Dim message As String = Nothing
 			Dim graph As Form = Nothing
-			Chart(b, Bench.Readings.Take(1).ToArray(), Sub(f)
-				message = Bench.MessageBoxText(f)
-				Bench.Click(f, "OK")
-			End Sub, Sub(f)
+			Chart(b, Bench.Readings.Take(1).ToArray(), Bench.Acknowledge(Sub(m) message = m), Sub(f)
 				graph = f
 				f.Close()
 			End Sub)
@@ -38,10 +35,7 @@ Public Class ChartTests
 		Using b As New Bench
 			Dim message As String = Nothing
 			Dim stats As String() = Nothing
-			Chart(b, {"030 00010 12/01/26 09:00:00", "060 00030 12/01/26 09:01:00"}, Sub(f)
-				message = Bench.MessageBoxText(f)
-				Bench.Click(f, "OK")
-			End Sub, Sub(f)
+			Chart(b, {"030 00010 12/01/26 09:00:00", "060 00030 12/01/26 09:01:00"}, Bench.Acknowledge(Sub(m) message = m), Sub(f)
 				stats = DirectCast(f, frmGraph).TextBox1.Lines
 				f.Close()
 			End Sub)

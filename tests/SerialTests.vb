@@ -5,6 +5,12 @@ Public Class SerialTests
 		Return b.Status
 	End Function
 
+	Private Shared Sub EraseAnsweredYes(ByVal b As Bench)
+		Query(b)
+		Bench.OnModal(Sub(f) Bench.Click(f, "Yes"))
+		b.Form.mnuErase.PerformClick()
+	End Sub
+
 	<Fact> Public Sub StartListsTheCounterPortAlone()
 		Using b As New Bench(True)
 			Assert.Equal({"COM3"}, b.Form.mnuComm.MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
@@ -15,10 +21,7 @@ Public Class SerialTests
 	<Fact> Public Sub QueryNeedsAPort()
 		Using b As New Bench(True)
 			Dim message As String = Nothing
-			Bench.OnModal(Sub(f)
-				message = Bench.MessageBoxText(f)
-				Bench.Click(f, "OK")
-			End Sub)
+			Bench.OnModal(Bench.Acknowledge(Sub(m) message = m))
 			b.Form.mnuQuery.PerformClick()
 			Assert.Equal("You must select a COM port first", message)
 			Assert.False(b.Form.mnuUpload.Enabled)
@@ -44,9 +47,7 @@ Public Class SerialTests
 
 	<Fact> Public Sub EraseEmptiesTheCounter()
 		Using b As New Bench(True)
-			Query(b)
-			Bench.OnModal(Sub(f) Bench.Click(f, "Yes"))
-			b.Form.mnuErase.PerformClick()
+			EraseAnsweredYes(b)
 			Assert.Equal("Digital Geiger Counter erase successful.", b.Status)
 			Assert.Equal("Digital Geiger Counter with 000 datapoints identified on COM3", Query(b))
 		End Using
@@ -54,9 +55,7 @@ Public Class SerialTests
 
 	<Fact> Public Sub UploadReportsReadingsThatDoNotComeAsNotReceived()
 		Using b As New Bench(True)
-			Query(b)
-			Bench.OnModal(Sub(f) Bench.Click(f, "Yes"))
-			b.Form.mnuErase.PerformClick()
+			EraseAnsweredYes(b)
 			b.Form.mnuUpload.PerformClick()
 			Assert.Equal({"Upload complete.", "Datapoint #3 not received!", "Datapoint #2 not received!", "Datapoint #1 not received!", "Uploading 3 datapoints..."}, b.Form.txtStatus.Lines.Take(5))
 			Assert.Equal(0, b.Form.ListBox1.Items.Count)
