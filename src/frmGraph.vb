@@ -52,20 +52,19 @@ Public Class frmGraph
         ' OLE Automation dates count days, so X world units are days from MINX.
         MAXX = MAXXD.ToOADate
         MINX = MINXD.ToOADate
-        ' "#####" prints 0 as empty; YMIN uses "####0" so it shows 0.
-        YMAX.Text = Format(MAXY, "#####")
-        YMED.Text = Format((MAXY - MINY) / 2 + MINY, "#####")
+        ' "####0" shows a count of 0 as 0, where "#####" leaves it empty.
+        YMAX.Text = Format(MAXY, "####0")
+        YMED.Text = Format((MAXY - MINY) / 2 + MINY, "####0")
         YMIN.Text = Format(MINY, "####0")
-        ' "hh" is a 12-hour clock with no AM/PM marker.
-        XMAX.Text = Format(MAXXD, "MM/dd/yy hh:mm:ss")
-        XMED.Text = Format(DateTime.FromOADate(MINX + (MAXX - MINX) / 2), "MM/dd/yy hh:mm:ss")
-        XMIN.Text = Format(MINXD, "MM/dd/yy hh:mm:ss")
+        XMAX.Text = Format(MAXXD, "MM/dd/yy HH:mm:ss")
+        XMED.Text = Format(DateTime.FromOADate(MINX + (MAXX - MINX) / 2), "MM/dd/yy HH:mm:ss")
+        XMIN.Text = Format(MINXD, "MM/dd/yy HH:mm:ss")
         Dim AVERAGE As Single
         Dim SD As Single
         STATISTICS(AVERAGE, SD)
         TextBox1.Text = "Number of datapoints=" + Format(PLOTPOINTS, "#####") + vbNewLine + _
-            "Maximum counts=" + Format(MAXY, "#####") + vbNewLine + _
-            "Minimum counts=" + Format(MINY, "#####") + vbNewLine + _
+            "Maximum counts=" + Format(MAXY, "####0") + vbNewLine + _
+            "Minimum counts=" + Format(MINY, "####0") + vbNewLine + _
             "Standard deviation=" + Format(SD, "#####.000") + vbNewLine + _
             "Average counts=" + Format(AVERAGE, "#####.000") + vbNewLine + _
             "Count period in seconds=" + Format(COUNTPERIOD, "#####")
@@ -89,15 +88,16 @@ Public Class frmGraph
     Private Sub picGraph_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picGraph.Paint
 
         Dim MyTranslatefloat As Single = 0
-        ' The shift is read back from YMAX.Text, so it is MAXY rounded, and CInt needs that text
-        ' to be non-empty.
+        ' The shift is read back from YMAX.Text, so it is MAXY rounded.
         Dim MyTranslateINT As Integer = -1 * CInt(YMAX.Text)
 
         e.Graphics.TranslateTransform(MyTranslatefloat, MyTranslateINT)
 
         Dim i As Integer
-        Dim XSCALE As Double = picGraph.ClientSize.Width / (MAXX - MINX)
-        Dim YSCALE As Double = picGraph.ClientSize.Height / (MINY - MAXY)
+        ' Readings that share one time or one count leave no range on that axis; a range of 1
+        ' keeps the scale finite.
+        Dim XSCALE As Double = picGraph.ClientSize.Width / If(MAXX > MINX, MAXX - MINX, 1)
+        Dim YSCALE As Double = picGraph.ClientSize.Height / If(MAXY > MINY, MINY - MAXY, -1)
         ' Append applies the scale after the shift by -MAXY, and the negative YSCALE flips the
         ' axis so MAXY lands at the top and MINY at the bottom. With height 395, MAXY=100 and
         ' MINY=50, a count of 75 gives (75-100)*395/(50-100) = 197.5.
@@ -133,6 +133,7 @@ Public Class frmGraph
 
     Private Sub CaptureScreen()
         Dim myGraphicsFromScreen As Graphics = Me.CreateGraphics
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = _
           New Bitmap(Me.Size.Width, Me.Size.Height, myGraphicsFromScreen)
         Dim myGraphicsFromPicture As Graphics = Graphics.FromImage(memoryImage)
@@ -146,6 +147,8 @@ Public Class frmGraph
                Me.ClientRectangle.Height, src, 0, 0, &HCC0020)
         myGraphicsFromScreen.ReleaseHdc(src)
         myGraphicsFromPicture.ReleaseHdc(dst)
+        myGraphicsFromScreen.Dispose()
+        myGraphicsFromPicture.Dispose()
 
 
     End Sub
@@ -187,6 +190,6 @@ Public Class frmGraph
         Y = MAXY - (CDbl(MAXY) - CDbl(MINY)) * CType(e.Y, Double) / (picGraph.ClientSize.Height - 1)
         X = DateTime.FromOADate(MINX + (MAXX - MINX) * CType(e.X, Double) / (picGraph.ClientSize.Width - 1))
 
-        TextBox2.Text = Format(X, "(MM/dd/yy hh:mm:ss") + " , " + Format(Y, "####0)")
+        TextBox2.Text = Format(X, "(MM/dd/yy HH:mm:ss") + " , " + Format(Y, "####0)")
     End Sub
 End Class

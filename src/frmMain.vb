@@ -313,7 +313,7 @@ Public Class frmMain
 
        Private Sub mnuChartData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChartData.Click
            Dim dlg As New frmGraph
-           Dim I, iTemp1, iTemp2, iMinCount, iMaxCount, iADFactor As Integer
+           Dim I, iTemp1, iTemp2, iMinCount, iMaxCount As Integer
            Dim strData As String
            Dim iLimit As Integer = 0
 
@@ -346,13 +346,11 @@ Public Class frmMain
                ' we have mixed count periods, need to convert them all into one
                For I = 0 To ListBox2.Items.Count - 1
                    iTemp2 = CInt(Mid$(ListBox2.Items(I), 1, 3))
-                   ' CInt rounds the ratio. Periods of 30 and 60 give a factor of 2, so a count
-                   ' of 100 becomes 200. A period of 30 against a maximum of 100 gives a factor
-                   ' of 3 and a period of 90.
-                   iADFactor = CInt(iMaxCount / iTemp2)
-                   COUNTPERIOD = iTemp2 * iADFactor
+                   ' Counts scale by the ratio of the periods. Periods of 30 and 60 turn a count
+                   ' of 100 into 200, and periods of 30 and 100 turn a count of 30 into 100.
+                   COUNTPERIOD = iMaxCount
                    iTemp1 = CInt(Mid$(ListBox2.Items(I), 5, 5))
-                   iTemp1 = iTemp1 * iADFactor
+                   iTemp1 = CInt(iTemp1 * iMaxCount / iTemp2)
                    iLimit = Len(ListBox2.Items(I))
                    ' Everything from column 11 on, the date and time, is kept unchanged while
                    ' period and count are rewritten.
@@ -367,8 +365,9 @@ Public Class frmMain
            ' copy the environment count and time to arrays m_Y & m_X
            For I = 0 To ListBox2.Items.Count - 1
                m_Y(I) = CInt(Mid$(ListBox2.Items(I), 5, 5))
-               ' CDate parses "MM/dd/yy HH:mm:ss" using the current culture's date order.
-               m_X(I) = CDate(Mid$(ListBox2.Items(I), 11, 17))
+               ' The list's dates are month first, "MM/dd/yy HH:mm:ss", whatever the regional
+               ' setting, so they are read in the invariant culture.
+               m_X(I) = Date.Parse(Mid$(ListBox2.Items(I), 11, 17), Globalization.CultureInfo.InvariantCulture)
            Next
            PLOTPOINTS = ListBox2.Items.Count
            dlg.ShowDialog(Me)

@@ -9,6 +9,13 @@ Public Class ChartTests
 		b.Form.mnuChartData.PerformClick()
 	End Sub
 
+	' Paints the chart into a bitmap as the window does.
+	Private Shared Sub Paint(ByVal g As frmGraph)
+		Using bmp As New Drawing.Bitmap(g.picGraph.ClientSize.Width, g.picGraph.ClientSize.Height), gr As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+			GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.picGraph, {New PaintEventArgs(gr, g.picGraph.ClientRectangle)})
+		End Using
+	End Sub
+
 	<Fact> Public Sub SelectingReadingsSetsSelectedCount()
 		Using b As New Bench
 			b.Form.ListBox1.Items.AddRange(Bench.Readings)
@@ -45,17 +52,45 @@ Public Class ChartTests
 		End Using
 	End Sub
 
+	' The list's dates are month first, also under a day-first regional setting.
 	<Fact> Public Sub GraphShowsAxesAndStatistics()
+		Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+		Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+		Try
+			Using b As New Bench
+				Dim g As frmGraph = Nothing
+				Dim labels As String() = Nothing
+				Chart(b, Bench.Readings, Sub(f)
+					g = DirectCast(f, frmGraph)
+					labels = {g.YMAX.Text, g.YMIN.Text, g.XMIN.Text, g.XMAX.Text}
+					f.Close()
+				End Sub)
+				Assert.Equal({"6", "2", "12/01/26 09:00:00", "12/01/26 09:02:00"}, labels)
+				Assert.Equal({"Number of datapoints=3", "Maximum counts=6", "Minimum counts=2", "Standard deviation=2.000", "Average counts=4.000", "Count period in seconds=60"}, g.TextBox1.Lines)
+			End Using
+		Finally
+			Threading.Thread.CurrentThread.CurrentCulture = culture
+		End Try
+	End Sub
+
+	' Counts that are all zero, and readings listed twice, leave no range on an axis.
+	<Fact> Public Sub GraphPaintsReadingsWithNoRange()
 		Using b As New Bench
-			Dim g As frmGraph = Nothing
-			Dim labels As String() = Nothing
-			Chart(b, Bench.Readings, Sub(f)
-				g = DirectCast(f, frmGraph)
-				labels = {g.YMAX.Text, g.YMIN.Text, g.XMIN.Text, g.XMAX.Text}
+			Dim zero As String = Nothing
+			Chart(b, {"060 00000 12/01/26 09:00:00", "060 00000 12/01/26 09:01:00"}, Sub(f)
+				Paint(DirectCast(f, frmGraph))
+				zero = DirectCast(f, frmGraph).YMAX.Text
 				f.Close()
 			End Sub)
-			Assert.Equal({"6", "2", "12/01/26 09:00:00", "12/01/26 09:02:00"}, labels)
-			Assert.Equal({"Number of datapoints=3", "Maximum counts=6", "Minimum counts=2", "Standard deviation=2.000", "Average counts=4.000", "Count period in seconds=60"}, g.TextBox1.Lines)
+			Assert.Equal("0", zero)
+			Dim painted As Boolean = False
+			b.Form.ListBox1.Items.Clear()
+			Chart(b, {Bench.Readings(0), Bench.Readings(0)}, Sub(f)
+				Paint(DirectCast(f, frmGraph))
+				painted = True
+				f.Close()
+			End Sub)
+			Assert.True(painted)
 		End Using
 	End Sub
 
