@@ -198,6 +198,9 @@ Public Class frmMain
                                Format$(data(7), "00"))
                            txtTotal.Text = CStr(ListBox1.Items.Count)
                            m_CommPort.ClearInputBuffer()
+                       Else
+                           m_CommPort.ClearInputBuffer()
+                           Call WriteMessage("Datapoint #" & Format$(i, "###") & " not received!")
                        End If
                    Catch ex As Exception
                        m_CommPort.ClearInputBuffer()
@@ -220,14 +223,14 @@ Public Class frmMain
 
            ' 6 is the Yes result.
            If reply = 6 Then
-               ' send erase command
-               m_CommPort.Write(System.Text.Encoding.ASCII.GetBytes("E"))
-               ' Erasing takes longer, so this waits a full second before reading the single "R"
-               ' reply.
-               Thread.Sleep(1000)
-               Application.DoEvents()
-               
                Try
+                   ' send erase command
+                   m_CommPort.Write(System.Text.Encoding.ASCII.GetBytes("E"))
+                   ' Erasing takes longer, so this waits a full second before reading the single
+                   ' "R" reply.
+                   Thread.Sleep(1000)
+                   Application.DoEvents()
+
                    m_CommPort.Read(1)
                    If Chr(m_CommPort.InputStream(0)) = "R" Then
                        m_CommPort.ClearInputBuffer()
@@ -265,11 +268,12 @@ Public Class frmMain
                bytes(4) = Hour(TimeOfDay)
                bytes(5) = Minute(TimeOfDay)
                bytes(6) = Second(TimeOfDay)
-               m_CommPort.Write(bytes)
-               Thread.Sleep(1000)
-               Application.DoEvents()
 
                Try
+                   m_CommPort.Write(bytes)
+                   Thread.Sleep(1000)
+                   Application.DoEvents()
+
                    m_CommPort.Read(1)
                    If Chr(m_CommPort.InputStream(0)) = "R" Then
                        m_CommPort.ClearInputBuffer()
@@ -384,7 +388,6 @@ Public Class frmMain
                ListBox1.Items.Add(strTemp)
            End While
            FileClose(1)
-           NUM_DATAPOINTS = ListBox1.Items.Count
            txtTotal.Text = ListBox1.Items.Count
        End Sub
 

@@ -53,12 +53,18 @@ Public Class Bench
 		End Get
 	End Property
 
+	' Stops the counter's stand-in, as when the counter is unplugged.
+	Public Sub StopCounter()
+		If m_Counter IsNot Nothing Then m_Counter.Kill() : m_Counter.WaitForExit()
+		m_Counter = Nothing
+	End Sub
+
 	Public Sub Dispose() Implements IDisposable.Dispose
 		' Answers that no form took end with the test.
 		s_Timers.ForEach(Sub(t) t.Dispose())
 		s_Timers.Clear()
 		If Not Form.IsDisposed Then Form.Close()
-		If m_Counter IsNot Nothing Then m_Counter.Kill() : m_Counter.WaitForExit()
+		StopCounter()
 		Directory.SetCurrentDirectory(Path.GetTempPath())
 		Directory.Delete(Folder, True)
 	End Sub

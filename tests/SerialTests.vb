@@ -62,6 +62,31 @@ Public Class SerialTests
 		End Using
 	End Sub
 
+	<Fact> Public Sub ImportKeepsTheCounterCountForUpload()
+		Using b As New Bench(True)
+			Query(b)
+			Dim file As String = Path.Combine(b.Folder, "in.txt")
+			IO.File.WriteAllLines(file, Enumerable.Repeat(Bench.Readings(0), 256))
+			Bench.OnModal(Bench.ChooseFile(file))
+			b.Form.mnuImport.PerformClick()
+			b.Form.mnuUpload.PerformClick()
+			Assert.Equal({"Upload complete.", "Datapoint #3 received.", "Datapoint #2 received.", "Datapoint #1 received.", "Uploading 3 datapoints..."}, b.Form.txtStatus.Lines.Take(5))
+			Assert.Equal("259", b.Form.txtTotal.Text)
+		End Using
+	End Sub
+
+	<Fact> Public Sub EraseAndSetDateFailWhenTheCounterIsGone()
+		Using b As New Bench(True)
+			Query(b)
+			b.StopCounter()
+			Bench.OnModal(Sub(f) Bench.Click(f, "Yes"), Sub(f) Bench.Click(f, "OK"))
+			b.Form.mnuErase.PerformClick()
+			Assert.Equal("Digital Geiger Counter erase failed!", b.Status)
+			b.Form.mnuSetdate.PerformClick()
+			Assert.Equal("Digital Geiger Counter set time/date failed!", b.Status)
+		End Using
+	End Sub
+
 	<Fact> Public Sub SetDateSetsTheCounterClockToToday()
 		Using b As New Bench(True)
 			Query(b)
