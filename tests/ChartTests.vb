@@ -9,10 +9,15 @@ Public Class ChartTests
 		b.Form.mnuChartData.PerformClick()
 	End Sub
 
-	' Paints the chart into a bitmap as the window does.
+	' Raises a control's event through its protected On... method, as the window does.
+	Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal args As EventArgs)
+		GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
+	End Sub
+
+	' Paints the chart into a bitmap.
 	Private Shared Sub Paint(ByVal g As frmGraph)
 		Using bmp As New Drawing.Bitmap(g.picGraph.ClientSize.Width, g.picGraph.ClientSize.Height), gr As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
-			GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.picGraph, {New PaintEventArgs(gr, g.picGraph.ClientRectangle)})
+			Raise(g.picGraph, "OnPaint", New PaintEventArgs(gr, g.picGraph.ClientRectangle))
 		End Using
 	End Sub
 
@@ -100,7 +105,7 @@ Public Class ChartTests
 			Chart(b, Bench.Readings, Sub(f)
 				Dim g As frmGraph = DirectCast(f, frmGraph)
 				Dim move As New MouseEventArgs(MouseButtons.None, 0, 0, g.picGraph.ClientSize.Height - 1, 0)
-				GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.picGraph, {move})
+				Raise(g.picGraph, "OnMouseMove", move)
 				readout = g.TextBox2.Text
 				f.Close()
 			End Sub)
