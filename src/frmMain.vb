@@ -221,8 +221,7 @@ Public Class frmMain
            ' get confirmation for the erase
            reply = MsgBox("Are you sure you want to erase data in Digital Geiger Counter?", MsgBoxStyle.YesNo, "ERASE")
 
-           ' 6 is the Yes result.
-           If reply = 6 Then
+           If reply = MsgBoxResult.Yes Then
                Try
                    ' send erase command
                    m_CommPort.Write(System.Text.Encoding.ASCII.GetBytes("E"))
