@@ -159,7 +159,6 @@ Public Class frmMain
            Dim datapoint As Integer
            Dim data(16) As Integer
            Dim index As Integer
-           Dim temp As Byte
 
            Call WriteMessage("Uploading " & Format$(NUM_DATAPOINTS, "##0") & " datapoints...")
 
@@ -174,8 +173,7 @@ Public Class frmMain
 
                    Try
                        m_CommPort.Read(34)
-                       temp = m_CommPort.InputStream(0)
-                       datapoint = Val(temp)
+                       datapoint = m_CommPort.InputStream(0)
                        ' A reply for the wrong index ends the whole upload without "Upload
                        ' complete."
                        If i <> datapoint Then Exit Sub
