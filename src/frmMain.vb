@@ -304,8 +304,6 @@ Public Class frmMain
        End Sub
 
        Private Sub mnuDeleteUData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteUData.Click
-           Dim iTemp As Integer
-           iTemp = ListBox1.Items.Count
            ListBox1.Items.Clear()
            txtTotal.Text = ListBox1.Items.Count.ToString
            txtSelected.Text = ListBox1.SelectedItems.Count.ToString
