@@ -87,11 +87,8 @@ Public Class frmGraph
     End Sub
     Private Sub picGraph_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picGraph.Paint
 
-        Dim MyTranslatefloat As Single = 0
         ' The shift is read back from YMAX.Text, so it is MAXY rounded.
-        Dim MyTranslateINT As Integer = -1 * CInt(YMAX.Text)
-
-        e.Graphics.TranslateTransform(MyTranslatefloat, MyTranslateINT)
+        e.Graphics.TranslateTransform(0, -CInt(YMAX.Text))
 
         Dim i As Integer
         ' Readings that share one time or one count leave no range on that axis; a range of 1
