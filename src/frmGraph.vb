@@ -184,8 +184,8 @@ Public Class frmGraph
         Dim X As Date
         Dim Y As Double
         ' Dividing by height-1 maps the last pixel row exactly to MINY. Row 0 gives MAXY.
-        Y = MAXY - (CDbl(MAXY) - CDbl(MINY)) * CType(e.Y, Double) / (picGraph.ClientSize.Height - 1)
-        X = DateTime.FromOADate(MINX + (MAXX - MINX) * CType(e.X, Double) / (picGraph.ClientSize.Width - 1))
+        Y = MAXY - (CDbl(MAXY) - CDbl(MINY)) * e.Y / (picGraph.ClientSize.Height - 1)
+        X = DateTime.FromOADate(MINX + (MAXX - MINX) * e.X / (picGraph.ClientSize.Width - 1))
 
         TextBox2.Text = Format(X, "(MM/dd/yy HH:mm:ss") + " , " + Format(Y, "####0)")
     End Sub
