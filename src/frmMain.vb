@@ -312,7 +312,7 @@ Public Class frmMain
 
        Private Sub mnuChartData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChartData.Click
            Dim dlg As New frmGraph
-           Dim I, iTemp1, iTemp2, iMinCount, iMaxCount As Integer
+           Dim I, iCount, iPeriod, iMinPeriod, iMaxPeriod As Integer
            Dim strData As String
            Dim iLimit As Integer = 0
 
@@ -331,35 +331,35 @@ Public Class frmMain
            ' now let's check the count period for the data points. If different, then we need to convert all to
            ' the same countperiod. We'll use the max countperiod as the common denominator.
 
-           iMaxCount = 0
-           iMinCount = 600
+           iMaxPeriod = 0
+           iMinPeriod = 600
            ' The smallest and largest count periods decide whether any scaling is needed. The
            ' largest becomes the common period.
            For I = 0 To ListBox2.Items.Count - 1
-               iTemp2 = CInt(Mid$(ListBox2.Items(I), 1, 3))
-               If iTemp2 > iMaxCount Then iMaxCount = iTemp2
-               If iTemp2 < iMinCount Then iMinCount = iTemp2
+               iPeriod = CInt(Mid$(ListBox2.Items(I), 1, 3))
+               If iPeriod > iMaxPeriod Then iMaxPeriod = iPeriod
+               If iPeriod < iMinPeriod Then iMinPeriod = iPeriod
            Next
-           If iMinCount <> iMaxCount Then
-               MsgBox("All data will be converted to " & Format$(iMaxCount, "####") & " seconds.")
+           If iMinPeriod <> iMaxPeriod Then
+               MsgBox("All data will be converted to " & Format$(iMaxPeriod, "####") & " seconds.")
                ' we have mixed count periods, need to convert them all into one
                For I = 0 To ListBox2.Items.Count - 1
-                   iTemp2 = CInt(Mid$(ListBox2.Items(I), 1, 3))
+                   iPeriod = CInt(Mid$(ListBox2.Items(I), 1, 3))
                    ' Counts scale by the ratio of the periods. Periods of 30 and 60 turn a count
                    ' of 100 into 200, and periods of 30 and 100 turn a count of 30 into 100.
-                   COUNTPERIOD = iMaxCount
-                   iTemp1 = CInt(Mid$(ListBox2.Items(I), 5, 5))
-                   iTemp1 = CInt(iTemp1 * iMaxCount / iTemp2)
+                   COUNTPERIOD = iMaxPeriod
+                   iCount = CInt(Mid$(ListBox2.Items(I), 5, 5))
+                   iCount = CInt(iCount * iMaxPeriod / iPeriod)
                    iLimit = Len(ListBox2.Items(I))
                    ' Everything from column 11 on, the date and time, is kept unchanged while
                    ' period and count are rewritten.
                    strData = Mid$(ListBox2.Items(I), 11, iLimit)
-                   ListBox2.Items(I) = Format$(COUNTPERIOD, "000 ") & Format$(iTemp1, "00000 ") & strData
+                   ListBox2.Items(I) = Format$(COUNTPERIOD, "000 ") & Format$(iCount, "00000 ") & strData
                Next
            Else
                ' All periods are equal here, so the last value read in the loop stands for all of
                ' them.
-               COUNTPERIOD = iTemp2
+               COUNTPERIOD = iPeriod
            End If
            ' copy the environment count and time to arrays m_Y & m_X
            For I = 0 To ListBox2.Items.Count - 1
