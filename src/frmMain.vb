@@ -294,7 +294,7 @@ Public Class frmMain
                For I As Integer = 0 To ListBox1.Items.Count - 1
                    PrintLine(1, ListBox1.Items.Item(I))
                Next
-               WriteMessage(ListBox1.Items.Count.ToString & " datapoints exported to textfile " & SaveFileDialog1.FileName.ToString)
+               WriteMessage(ListBox1.Items.Count.ToString & " datapoints exported to textfile " & SaveFileDialog1.FileName)
                FileClose(1)
            End If
        End Sub
@@ -374,13 +374,11 @@ Public Class frmMain
        End Sub
        
        Private Sub mnuImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImport.Click
-           Dim strTemp As String
            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
            FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Read)
            While Not EOF(1)
-               strTemp = LineInput(1)
                ' Imported lines are added after any readings already listed.
-               ListBox1.Items.Add(strTemp)
+               ListBox1.Items.Add(LineInput(1))
            End While
            FileClose(1)
            txtTotal.Text = ListBox1.Items.Count
