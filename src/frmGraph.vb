@@ -72,7 +72,6 @@ Public Class frmGraph
     Public Sub STATISTICS(ByRef AVERAGE As Single, ByRef SD As Single)
         Dim i As Integer
         Dim SUM As Double = 0
-        SUM = 0
         For i = 0 To PLOTPOINTS - 1
             SUM = SUM + m_Y(i)
         Next
