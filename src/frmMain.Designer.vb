@@ -29,7 +29,7 @@ Partial Class frmMain
        Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
        Friend WithEvents mnuExport As System.Windows.Forms.MenuItem
        Friend WithEvents Label4 As System.Windows.Forms.Label
-       Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+       Friend WithEvents mnuData As System.Windows.Forms.MenuItem
        Friend WithEvents mnuDeleteUData As System.Windows.Forms.MenuItem
        Friend WithEvents mnuChartData As System.Windows.Forms.MenuItem
        Friend WithEvents mnuImport As System.Windows.Forms.MenuItem
@@ -58,7 +58,7 @@ Partial Class frmMain
            Me.mnuErase = New System.Windows.Forms.MenuItem
            Me.mnuSetdate = New System.Windows.Forms.MenuItem
            Me.mnuComm = New System.Windows.Forms.MenuItem
-           Me.MenuItem2 = New System.Windows.Forms.MenuItem
+           Me.mnuData = New System.Windows.Forms.MenuItem
            Me.mnuChartData = New System.Windows.Forms.MenuItem
            Me.mnuDeleteUData = New System.Windows.Forms.MenuItem
            Me.txtStatus = New System.Windows.Forms.TextBox
@@ -78,7 +78,7 @@ Partial Class frmMain
            '
            'mnuMain
            '
-           Me.mnuMain.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuHelp, Me.mnuDGC, Me.mnuComm, Me.MenuItem2})
+           Me.mnuMain.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuHelp, Me.mnuDGC, Me.mnuComm, Me.mnuData})
            Me.mnuMain.RightToLeft = CType(resources.GetObject("mnuMain.RightToLeft"), System.Windows.Forms.RightToLeft)
            '
            'mnuFile
@@ -192,15 +192,15 @@ Partial Class frmMain
            Me.mnuComm.Text = resources.GetString("mnuComm.Text")
            Me.mnuComm.Visible = CType(resources.GetObject("mnuComm.Visible"), Boolean)
            '
-           'MenuItem2
+           'mnuData
            '
-           Me.MenuItem2.Enabled = CType(resources.GetObject("MenuItem2.Enabled"), Boolean)
-           Me.MenuItem2.Index = 4
-           Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuChartData, Me.mnuDeleteUData})
-           Me.MenuItem2.Shortcut = CType(resources.GetObject("MenuItem2.Shortcut"), System.Windows.Forms.Shortcut)
-           Me.MenuItem2.ShowShortcut = CType(resources.GetObject("MenuItem2.ShowShortcut"), Boolean)
-           Me.MenuItem2.Text = resources.GetString("MenuItem2.Text")
-           Me.MenuItem2.Visible = CType(resources.GetObject("MenuItem2.Visible"), Boolean)
+           Me.mnuData.Enabled = CType(resources.GetObject("mnuData.Enabled"), Boolean)
+           Me.mnuData.Index = 4
+           Me.mnuData.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuChartData, Me.mnuDeleteUData})
+           Me.mnuData.Shortcut = CType(resources.GetObject("mnuData.Shortcut"), System.Windows.Forms.Shortcut)
+           Me.mnuData.ShowShortcut = CType(resources.GetObject("mnuData.ShowShortcut"), Boolean)
+           Me.mnuData.Text = resources.GetString("mnuData.Text")
+           Me.mnuData.Visible = CType(resources.GetObject("mnuData.Visible"), Boolean)
            '
            'mnuChartData
            '
