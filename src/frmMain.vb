@@ -343,11 +343,11 @@ Public Class frmMain
            If iMinPeriod <> iMaxPeriod Then
                MsgBox("All data will be converted to " & Format$(iMaxPeriod, "####") & " seconds.")
                ' we have mixed count periods, need to convert them all into one
+               COUNTPERIOD = iMaxPeriod
                For I = 0 To ListBox2.Items.Count - 1
                    iPeriod = CInt(Mid$(ListBox2.Items(I), 1, 3))
                    ' Counts scale by the ratio of the periods. Periods of 30 and 60 turn a count
                    ' of 100 into 200, and periods of 30 and 100 turn a count of 30 into 100.
-                   COUNTPERIOD = iMaxPeriod
                    iCount = CInt(Mid$(ListBox2.Items(I), 5, 5))
                    iCount = CInt(iCount * iMaxPeriod / iPeriod)
                    iLimit = Len(ListBox2.Items(I))
